@@ -1,0 +1,3 @@
+Public Class ClsProgress
+    Shared Tm As Integer
+End Class

@@ -1,0 +1,34 @@
+Public Class DlgProjPack
+
+    Private m_srcProjName As String
+    Private m_domain As String
+    Private m_proj As String
+    Private m_catalogs() As String
+    Private m_strSavedTo As String
+
+    Public Sub New(ByVal strProjName As String, ByVal ProjCfg As DomProjCfg)
+        ' Appel requis par le concepteur.
+        InitializeComponent()
+
+        ' Ajoutez une initialisation quelconque après l'appel InitializeComponent().
+        m_srcProjName = strProjName
+        ' If ProjCfg or its mDomain is Nothing, the constructor throws here, before any field is
+        ' set.
+        Dim domCfg As DomCfg = ProjCfg.mDomain
+        m_domain = domCfg.Name
+        m_proj = ProjCfg.Name
+        Dim ProjCatCfgs() As DomProjCatCfg = ProjCfg.mCatalog
+        ' A project with no catalogs leaves m_catalogs as Nothing rather than an empty array, so
+        ' readers must check for Nothing.
+        If (Not ProjCatCfgs Is Nothing) AndAlso ProjCatCfgs.Length > 0 Then
+            ReDim m_catalogs(ProjCatCfgs.Length - 1)
+            Dim idx As Integer
+            For idx = 0 To ProjCatCfgs.Length - 1 Step 1
+                m_catalogs(idx) = (ProjCatCfgs(idx)).Name
+            Next
+        End If
+        ' Load is wired by hand here instead of through a Handles clause.
+        AddHandler Load, AddressOf DlgProjPack_Load
+    End Sub
+
+End Class

@@ -1,0 +1,8 @@
+Partial Class FormInst
+
+    Public Sub New()
+        InitializeComponent()
+        InitializeObject()
+    End Sub
+
+End Class

@@ -1,0 +1,5 @@
+Partial Class GdbsCfgXtree
+
+    Private components As System.ComponentModel.IContainer
+
+End Class

@@ -1,0 +1,21 @@
+Public Class PropertyGridXTree
+
+    Friend HshCfgObjs As Hashtable
+
+    ''' <summary>
+    ''' Initialize must follow InitializeComponent, because PropertyGrid1 is created there.
+    ''' </summary>
+    Public Sub New()
+        MyBase.New()
+
+        ' This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        ' Add any initialization after the InitializeComponent() call
+        Initialize()
+    End Sub
+
+    ' for the reuse object bindings will be overrided by child class to update cfgProp25 binding
+    Protected Overridable Sub PropValueChanged(ByVal O As Object, ByVal a As PropertyValueChangedEventArgs)
+    End Sub
+End Class
