@@ -38,6 +38,16 @@ Public Class BaseXTree
         Initialize()
     End Sub
 
+    Private Sub Initialize()
+        AddHandler TreeView1.AfterSelect, AddressOf TreeView1_AfterSelect
+    End Sub
+
+    Private Sub TreeView1_AfterSelect(ByVal sender As Object, ByVal e As TreeViewEventArgs)
+        CurrentTNode = e.Node
+        CurrentXNode = TryCast(e.Node.Tag, XmlElement)
+        RefreshRightCtrl(CurrentXNode)
+    End Sub
+
     Public Overridable Sub RefreshRightCtrl(ByRef xNode As XmlElement)
     End Sub
 

@@ -31,4 +31,16 @@ Public Class DlgProjPack
         AddHandler Load, AddressOf DlgProjPack_Load
     End Sub
 
+    ''' <summary>
+    ''' Shows the project and its catalogs, checked.
+    ''' </summary>
+    Private Sub DlgProjPack_Load(ByVal sender As Object, ByVal e As EventArgs)
+        LblProj.Text = m_domain & "\" & m_proj
+        If m_catalogs IsNot Nothing Then
+            For Each catName As String In m_catalogs
+                LstCats.Items.Add(catName, True)
+            Next
+        End If
+    End Sub
+
 End Class

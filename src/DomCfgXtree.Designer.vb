@@ -9,6 +9,10 @@ Partial Class DomCfgXtree
     '不要使用代码编辑器修改它。
     Private components As System.ComponentModel.IContainer
 
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Me.Name = "DomCfgXtree"
+    End Sub
+
 #End Region
 
 End Class

@@ -11,9 +11,9 @@ Imports System.ComponentModel
     <XmlAttribute("domainName")> Public mDomainName As String 'string 
     ''' <summary>
     ''' Stored as the Int32 value of XsBool so it serializes as a number. Defaults to
-    ''' XsBool.True, matching DefaultValue on UsingCatStructXml.
+    ''' XsBool.Yes, matching DefaultValue on UsingCatStructXml.
     ''' </summary>
-    <XmlAttribute("usingCatStructXml")> Public mUsingCatStructXml As Int32 = XsBool.True 'bool 
+    <XmlAttribute("usingCatStructXml")> Public mUsingCatStructXml As Int32 = XsBool.Yes 'bool 
     <XmlAttribute("srcDomainName")> Public mSrcDomainName As String 'string 
     <XmlAttribute("domainPath")> Public mDomainPath As String 'string 
     <XmlAttribute("srcDomainPath")> Public mSrcDomainPath As String 'string 
@@ -38,7 +38,7 @@ Imports System.ComponentModel
     ''' <summary>
     ''' Casts between the stored Int32 and XsBool on every access.
     ''' </summary>
-    <System.ComponentModel.Browsable(False)> <System.ComponentModel.ReadOnly(True)> <System.ComponentModel.DefaultValue(XsBool.True)> <XmlIgnore()> Public Property UsingCatStructXml() As XsBool
+    <System.ComponentModel.Browsable(False)> <System.ComponentModel.ReadOnly(True)> <System.ComponentModel.DefaultValue(XsBool.Yes)> <XmlIgnore()> Public Property UsingCatStructXml() As XsBool
         Get
             Return (CType(mUsingCatStructXml, XsBool))
         End Get

@@ -25,7 +25,7 @@ Public Class FormMain
     End Sub
 
     Private Sub CloseSettingsToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        close_settings()
+        CloseConfig()
     End Sub
 
     Private Sub CMenuItemStart_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CMenuItemStart.Click
@@ -58,7 +58,7 @@ Public Class FormMain
 
 
     Private Sub MenuItemServiceStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemServiceStart.Click
-
+        ServiceStart()
     End Sub
 
     Private Sub MenuItemServicePause_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemServicePause.Click
@@ -66,7 +66,7 @@ Public Class FormMain
     End Sub
 
     Private Sub MenuItemServiceStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemServiceStop.Click
-
+        ServiceStop()
     End Sub
 
 
@@ -75,7 +75,81 @@ Public Class FormMain
     End Sub
 
     Private Sub FormMain_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+        CloseConfig()
+    End Sub
 
+    Private Sub InitForm()
+        Text = g_ProductDesc
+        GdbsCfgXtree1.AppPath = gs_AppPath
+        DomCfgXtree1.AppPath = gs_AppPath
+        g_ServiceController = New ServiceController(g_gdbsmgrSPName)
+    End Sub
+
+    ''' <summary>
+    ''' Shows the service's status and enables Start and Stop to match; ServiceStart and ServiceStop
+    ''' call it again.
+    ''' </summary>
+    Private Sub FormMain_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim status As SERVICE = g_ServiceController.Status
+        g_gdbsmgrServiceStatus = status.ToString()
+        StatusBarPanelSvcStatus.Text = g_gdbsmgrServiceStatus
+        MenuItemServiceStart.Enabled = (status = SERVICE.STOPPED)
+        CMenuItemStart.Enabled = MenuItemServiceStart.Enabled
+        MenuItemServiceStop.Enabled = (status = SERVICE.RUNNING)
+        CMenuItemStop.Enabled = MenuItemServiceStop.Enabled
+    End Sub
+
+    Private Sub ServiceStart()
+        Try
+            g_ServiceController.Start()
+            g_ServiceController.WaitForStatus(ServiceControllerStatus.Running, TimeSpan.FromSeconds(30))
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+        FormMain_Load(Me, EventArgs.Empty)
+    End Sub
+
+    Private Sub ServiceStop()
+        Try
+            g_ServiceController.Stop()
+            g_ServiceController.WaitForStatus(ServiceControllerStatus.Stopped, TimeSpan.FromSeconds(30))
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+        FormMain_Load(Me, EventArgs.Empty)
+    End Sub
+
+    ''' <summary>
+    ''' Opens the server settings, then the data root that they name.
+    ''' </summary>
+    Private Sub OpenConfig()
+        CloseConfig()
+        GdbsCfgXtree1.Open()
+        DomCfgXtree1.DataRootPath = GdbsCfgXtree1.ObjGdbsCfg.DataRoot
+        DomCfgXtree1.Open()
+    End Sub
+
+    ''' <summary>
+    ''' Closes both trees; each saves what changed.
+    ''' </summary>
+    Private Sub CloseConfig()
+        GdbsCfgXtree1.Close()
+        DomCfgXtree1.Close()
+    End Sub
+
+    Private Sub GdbsCfgXtree1_DataRootChanged(ByVal newDataRoot As String) Handles GdbsCfgXtree1.DataRootChanged
+        DomCfgXtree1.Close()
+        DomCfgXtree1.DataRootPath = newDataRoot
+        DomCfgXtree1.Open()
+    End Sub
+
+    Private Sub ShowAbout()
+        Using frmAbout As New CFrmAbout()
+            frmAbout.LblName.Text = g_ProductDesc
+            frmAbout.LblVersion.Text = g_PublishVersion
+            frmAbout.LblCopyright.Text = g_CopyrightDesc
+            frmAbout.ShowDialog(Me)
+        End Using
     End Sub
 
     ''' <summary>

@@ -4,4 +4,8 @@ Partial Class GdbsMgrXTree
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Me.Name = "GdbsMgrXTree"
+    End Sub
+
 End Class

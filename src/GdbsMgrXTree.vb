@@ -15,11 +15,31 @@ Public Class GdbsMgrXTree
         InitXTree()
     End Sub
 
-    Public Overridable Sub Close()
+    ''' <summary>
+    ''' Empties the tree and the grid; nothing is changed then.
+    ''' </summary>
+    Private Sub InitXTree()
+        TreeView1.Nodes.Clear()
+        HshCfgObjs.Clear()
+        PropertyGrid1.SelectedObject = Nothing
+        _Changed = False
+    End Sub
 
+    Public Overridable Sub Open()
+    End Sub
+
+    ''' <summary>
+    ''' The trees that derive from this one save what changed, then call this.
+    ''' </summary>
+    Public Overridable Sub Close()
+        InitXTree()
     End Sub
 
     Public ReadOnly Property Changed As Boolean
+
+    Protected Overrides Sub PropValueChanged(ByVal O As Object, ByVal a As PropertyValueChangedEventArgs)
+        _Changed = True
+    End Sub
 
 
 End Class

@@ -19,6 +19,7 @@ Public Class InstallOp
     Friend Project As String
     Friend Catalog As String
     Friend UsingCatStructXml As Boolean
+    Friend UseGlobCgiDir As Boolean
 
     Public Sub New(ByRef objXtree As DomCfgXtree)
         DomXtree = objXtree

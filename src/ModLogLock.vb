@@ -9,6 +9,18 @@ Module ModLogLock
     Friend gblnLoged As Integer
     Friend gstrRunningLog As String
     Friend gintErrorNum As Integer
+    Friend g_BeDevelopment As String
     Friend Sub WriteLog(ByVal strMsg As String)
     End Sub
+
+    ''' <summary>
+    ''' The public kernel library's password; 0 where the library can't be created.
+    ''' </summary>
+    Friend Function GetLibPwd() As Integer
+        Try
+            Return CreateObject("GSPUBLIB.IRevpfcHelper").LibPwd
+        Catch ex As Exception
+            Return 0
+        End Try
+    End Function
 End Module

@@ -94,4 +94,29 @@ Module ModMain
     Friend g_bIsInstallPNGProduct As Boolean
     Friend g_mainDirLen As Integer
 
+    Private m_LangStrs As New Resources.ResourceManager("gdbsmgr.Lang", GetType(ModMain).Assembly)
+
+    Friend Function GetLangStr(ByVal key As String) As String
+        Return m_LangStrs.GetString(key)
+    End Function
+
+    Sub UserLogInit()
+        gblnLoged = 0
+        gintErrorNum = 0
+        gstrRunningLog = gs_AppDataPath & "\gdbsmgr.log"
+    End Sub
+
+    ''' <summary>
+    ''' Reads the installed server's entries; an absent key leaves them Nothing.
+    ''' </summary>
+    Sub LoadVersionFromRegistry()
+        Dim key As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\" & g_gdbsmgrSPName)
+        If key Is Nothing Then Return
+        g_ProductInstPath = key.GetValue("ProductInstPath")
+        g_SMgrServiceAppPath = key.GetValue("SMgrServiceAppPath")
+        g_ServerGuid = key.GetValue("ServerGuid")
+        g_ServiceGuid = key.GetValue("ServiceGuid")
+        key.Close()
+    End Sub
+
 End Module

@@ -10,6 +10,31 @@ Partial Class PropertyGridXTree
 
     Private components As System.ComponentModel.IContainer
 
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Me.PropertyGrid1 = New System.Windows.Forms.PropertyGrid
+        Me.Panel1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'PropertyGrid1
+        '
+        Me.PropertyGrid1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.PropertyGrid1.Location = New System.Drawing.Point(0, 0)
+        Me.PropertyGrid1.Name = "PropertyGrid1"
+        Me.PropertyGrid1.Size = New System.Drawing.Size(397, 400)
+        Me.PropertyGrid1.TabIndex = 0
+        '
+        'Panel1
+        '
+        Me.Panel1.Controls.Add(Me.PropertyGrid1)
+        '
+        'PropertyGridXTree
+        '
+        Me.Name = "PropertyGridXTree"
+        Me.Panel1.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+
 #End Region
 
 End Class

@@ -15,6 +15,18 @@ Public Class PropertyGridXTree
         Initialize()
     End Sub
 
+    Private Sub Initialize()
+        HshCfgObjs = New Hashtable
+        AddHandler PropertyGrid1.PropertyValueChanged, AddressOf PropValueChanged
+    End Sub
+
+    ''' <summary>
+    ''' Shows the selected node's cfg object in PropertyGrid1.
+    ''' </summary>
+    Public Overrides Sub RefreshRightCtrl(ByRef xNode As System.Xml.XmlElement)
+        PropertyGrid1.SelectedObject = HshCfgObjs(CurrentTNode)
+    End Sub
+
     ' for the reuse object bindings will be overrided by child class to update cfgProp25 binding
     Protected Overridable Sub PropValueChanged(ByVal O As Object, ByVal a As PropertyValueChangedEventArgs)
     End Sub
