@@ -1,0 +1,44 @@
+Public Class FormMainTests
+
+    Private Function ShowFormMain(ByVal appPath As String) As FormMain
+        gs_AppPath = appPath
+        g_gdbsmgrSPName = "gdbsmgr-" & Guid.NewGuid().ToString("N")
+        Dim frm As New FormMain()
+        frm.Show()
+        Return frm
+    End Function
+
+    <Fact>
+    Public Sub ConfigureOpenFillsBothTreesAndCloseKeepsTheEdit()
+        Dim dataRoot As String = Nothing
+        Dim frm As FormMain = ShowFormMain(MakeAppPath(dataRoot))
+        frm.MenuItemOpen.PerformClick()
+        Assert.Equal(1, frm.GdbsCfgXtree1.TreeView1.Nodes.Count)
+        Assert.Equal(dataRoot, frm.DomCfgXtree1.TreeView1.Nodes(0).Text)
+        Assert.Equal(2, frm.DomCfgXtree1.TreeView1.Nodes(0).Nodes.Count)
+
+        Dim otherRoot As String = MakeDataRoot(dataRoot & "-other")
+        EditInGrid(frm.GdbsCfgXtree1, {}, "DataRoot", otherRoot)
+        Assert.Equal(otherRoot, frm.DomCfgXtree1.TreeView1.Nodes(0).Text)
+        frm.MenuItemClose.PerformClick()
+        Assert.Equal(0, frm.DomCfgXtree1.TreeView1.Nodes.Count)
+        Assert.Equal(otherRoot, XDocument.Load(Path.Combine(gs_AppPath, "gdbscfg.xml")).Root.<dataRoot>.Value)
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ServiceStartThenStopShowsTheStatus()
+        Dim dataRoot As String = Nothing
+        Dim frm As FormMain = ShowFormMain(MakeAppPath(dataRoot))
+        Assert.Equal("STOPPED", frm.StatusBarPanelSvcStatus.Text)
+        frm.MenuItemServiceStart.PerformClick()
+        Assert.Equal("RUNNING", frm.StatusBarPanelSvcStatus.Text)
+        Assert.False(frm.MenuItemServiceStart.Enabled)
+        Assert.True(frm.CMenuItemStop.Enabled)
+        frm.MenuItemServiceStop.PerformClick()
+        Assert.Equal("STOPPED", frm.StatusBarPanelSvcStatus.Text)
+        Assert.Equal("STOPPED", g_gdbsmgrServiceStatus)
+        frm.Close()
+    End Sub
+
+End Class
