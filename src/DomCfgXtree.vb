@@ -68,6 +68,15 @@ Public Class DomCfgXtree
     End Sub
 
     ''' <summary>
+    ''' Closes the data root that is open, then opens the one given.
+    ''' </summary>
+    Friend Overloads Sub Open(ByVal dataRoot As String)
+        Close()
+        DataRootPath = dataRoot
+        Open()
+    End Sub
+
+    ''' <summary>
     ''' Writes dataroot.xml when the data root's own settings changed, and catstruct.xml of each
     ''' domain that changed.
     ''' </summary>

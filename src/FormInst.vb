@@ -16,15 +16,12 @@ Partial Class FormInst
     ''' </summary>
     Private Sub FormInst_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         GdbsCfgXtree1.Open()
-        DomCfgXtree1.DataRootPath = GdbsCfgXtree1.ObjGdbsCfg.DataRoot
-        DomCfgXtree1.Open()
+        DomCfgXtree1.Open(GdbsCfgXtree1.ObjGdbsCfg.DataRoot)
         g_InstallOp = New InstallOp(DomCfgXtree1)
     End Sub
 
     Private Sub GdbsCfgXtree1_DataRootChanged(ByVal newDataRoot As String) Handles GdbsCfgXtree1.DataRootChanged
-        DomCfgXtree1.Close()
-        DomCfgXtree1.DataRootPath = newDataRoot
-        DomCfgXtree1.Open()
+        DomCfgXtree1.Open(newDataRoot)
     End Sub
 
 End Class

@@ -125,8 +125,7 @@ Public Class FormMain
     Private Sub OpenConfig()
         CloseConfig()
         GdbsCfgXtree1.Open()
-        DomCfgXtree1.DataRootPath = GdbsCfgXtree1.ObjGdbsCfg.DataRoot
-        DomCfgXtree1.Open()
+        DomCfgXtree1.Open(GdbsCfgXtree1.ObjGdbsCfg.DataRoot)
     End Sub
 
     ''' <summary>
@@ -138,9 +137,7 @@ Public Class FormMain
     End Sub
 
     Private Sub GdbsCfgXtree1_DataRootChanged(ByVal newDataRoot As String) Handles GdbsCfgXtree1.DataRootChanged
-        DomCfgXtree1.Close()
-        DomCfgXtree1.DataRootPath = newDataRoot
-        DomCfgXtree1.Open()
+        DomCfgXtree1.Open(newDataRoot)
     End Sub
 
     Private Sub ShowAbout()

@@ -4,7 +4,13 @@ Public Class ConfigTreeTests
 
     Private Function OpenDomTree(ByVal dataRoot As String) As DomCfgXtree
         Dim tree As DomCfgXtree = Shown(New DomCfgXtree())
-        tree.DataRootPath = dataRoot
+        tree.Open(dataRoot)
+        Return tree
+    End Function
+
+    Private Function OpenGdbsTree(ByRef dataRoot As String) As GdbsCfgXtree
+        Dim tree As GdbsCfgXtree = Shown(New GdbsCfgXtree())
+        tree.AppPath = MakeAppPath(dataRoot)
         tree.Open()
         Return tree
     End Function
@@ -12,9 +18,7 @@ Public Class ConfigTreeTests
     <Fact>
     Public Sub OpenShowsDataRootDomainsProjectsAndCatalogs()
         Dim dataRoot As String = Nothing
-        Dim gdbsTree As GdbsCfgXtree = Shown(New GdbsCfgXtree())
-        gdbsTree.AppPath = MakeAppPath(dataRoot)
-        gdbsTree.Open()
+        Dim gdbsTree As GdbsCfgXtree = OpenGdbsTree(dataRoot)
         Assert.Equal(1, gdbsTree.TreeView1.Nodes.Count)
         Assert.Equal(dataRoot, CType(gdbsTree.PropertyGrid1.SelectedObject, GdbsCfg).DataRoot)
 
@@ -58,9 +62,7 @@ Public Class ConfigTreeTests
     <Fact>
     Public Sub EditOfDataRootRaisesDataRootChangedAndCloseSavesIt()
         Dim dataRoot As String = Nothing
-        Dim tree As GdbsCfgXtree = Shown(New GdbsCfgXtree())
-        tree.AppPath = MakeAppPath(dataRoot)
-        tree.Open()
+        Dim tree As GdbsCfgXtree = OpenGdbsTree(dataRoot)
         Dim raised As String = Nothing
         AddHandler tree.DataRootChanged, Sub(newDataRoot) raised = newDataRoot
         EditInGrid(tree, {}, "DataRoot", "/srv/other")

@@ -23,8 +23,7 @@ Public Class InstallTests
         Dim dataRoot As String = Nothing
         MakeAppPath(dataRoot)
         Dim tree As New DomCfgXtree()
-        tree.DataRootPath = dataRoot
-        tree.Open()
+        tree.Open(dataRoot)
         Dim projCfg As DomProjCfg = tree.HshCfgObjs(tree.TreeView1.Nodes(0).Nodes(0).Nodes(0))
         Using dlg As New DlgProjPack("proj1", projCfg)
             dlg.Show()
