@@ -120,10 +120,11 @@ Public Class FormMain
     End Sub
 
     ''' <summary>
-    ''' Opens the server settings, then the data root that they name.
+    ''' Opens the server settings, then the data root that they name; Open(dataRoot) closes the data
+    ''' root that was open.
     ''' </summary>
     Private Sub OpenConfig()
-        CloseConfig()
+        GdbsCfgXtree1.Close()
         GdbsCfgXtree1.Open()
         DomCfgXtree1.Open(GdbsCfgXtree1.ObjGdbsCfg.DataRoot)
     End Sub
