@@ -36,6 +36,14 @@ Public Class FormMain
         ServiceStop()
     End Sub
 
+    Private Sub CMenuItemPause_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CMenuItemPause.Click
+        ServicePause()
+    End Sub
+
+    Private Sub CMenuItemContinue_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CMenuItemContinue.Click
+        ServiceContinue()
+    End Sub
+
     Private Sub MenuItemOpen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemOpen.Click
         OpenConfig()
     End Sub
@@ -62,7 +70,7 @@ Public Class FormMain
     End Sub
 
     Private Sub MenuItemServicePause_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemServicePause.Click
-
+        ServicePause()
     End Sub
 
     Private Sub MenuItemServiceStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemServiceStop.Click
@@ -71,7 +79,7 @@ Public Class FormMain
 
 
     Private Sub MenuItemServiceContinue_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemServiceContinue.Click
-
+        ServiceContinue()
     End Sub
 
     Private Sub FormMain_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
@@ -86,8 +94,8 @@ Public Class FormMain
     End Sub
 
     ''' <summary>
-    ''' Shows the service's status and enables Start and Stop to match; ServiceStart and ServiceStop
-    ''' call it again.
+    ''' Shows the service's status and enables Start, Stop, Pause and Continue to match; ServiceStart,
+    ''' ServiceStop, ServicePause and ServiceContinue call it again.
     ''' </summary>
     Private Sub FormMain_Load(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim status As SERVICE = g_ServiceController.Status
@@ -97,22 +105,36 @@ Public Class FormMain
         CMenuItemStart.Enabled = MenuItemServiceStart.Enabled
         MenuItemServiceStop.Enabled = (status = SERVICE.RUNNING)
         CMenuItemStop.Enabled = MenuItemServiceStop.Enabled
+        MenuItemServicePause.Enabled = (status = SERVICE.RUNNING)
+        CMenuItemPause.Enabled = MenuItemServicePause.Enabled
+        MenuItemServiceContinue.Enabled = (status = SERVICE.PAUSED)
+        CMenuItemContinue.Enabled = MenuItemServiceContinue.Enabled
     End Sub
 
     Private Sub ServiceStart()
-        Try
-            g_ServiceController.Start()
-            g_ServiceController.WaitForStatus(ServiceControllerStatus.Running, TimeSpan.FromSeconds(30))
-        Catch ex As Exception
-            MsgBox(ex.Message)
-        End Try
-        FormMain_Load(Me, EventArgs.Empty)
+        ServiceControl(AddressOf g_ServiceController.Start, ServiceControllerStatus.Running)
     End Sub
 
     Private Sub ServiceStop()
+        ServiceControl(AddressOf g_ServiceController.Stop, ServiceControllerStatus.Stopped)
+    End Sub
+
+    Private Sub ServicePause()
+        ServiceControl(AddressOf g_ServiceController.Pause, ServiceControllerStatus.Paused)
+    End Sub
+
+    Private Sub ServiceContinue()
+        ServiceControl(AddressOf g_ServiceController.Continue, ServiceControllerStatus.Running)
+    End Sub
+
+    ''' <summary>
+    ''' Sends the service one control, waits for the status it leads to and shows an error's message,
+    ''' then shows the status as FormMain_Load does.
+    ''' </summary>
+    Private Sub ServiceControl(ByVal control As Action, ByVal desiredStatus As ServiceControllerStatus)
         Try
-            g_ServiceController.Stop()
-            g_ServiceController.WaitForStatus(ServiceControllerStatus.Stopped, TimeSpan.FromSeconds(30))
+            control()
+            g_ServiceController.WaitForStatus(desiredStatus, TimeSpan.FromSeconds(30))
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try

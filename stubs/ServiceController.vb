@@ -1,7 +1,8 @@
 ' Stand-in for System.ServiceProcess.ServiceController. Mono's own class throws
 ' NotImplementedException on Linux, and the Windows service manager is a host these machines lack.
 ' It keeps each service's status in this process only: Start makes it Running, Stop makes it
-' Stopped. Only the members the program calls are here.
+' Stopped, Pause makes it Paused and Continue makes it Running. Only the members the program calls
+' are here.
 Namespace Global.System.ServiceProcess
 
     ''' <summary>
@@ -40,6 +41,14 @@ Namespace Global.System.ServiceProcess
 
         Public Sub [Stop]()
             SetStatus(ServiceControllerStatus.Stopped)
+        End Sub
+
+        Public Sub Pause()
+            SetStatus(ServiceControllerStatus.Paused)
+        End Sub
+
+        Public Sub [Continue]()
+            SetStatus(ServiceControllerStatus.Running)
         End Sub
 
         ''' <summary>

@@ -27,7 +27,7 @@ Public Class FormMainTests
     End Sub
 
     <Fact>
-    Public Sub ServiceStartThenStopShowsTheStatus()
+    Public Sub ServiceStartPauseContinueStopShowsTheStatus()
         Dim dataRoot As String = Nothing
         Dim frm As FormMain = ShowFormMain(MakeAppPath(dataRoot))
         Assert.Equal("STOPPED", frm.StatusBarPanelSvcStatus.Text)
@@ -35,6 +35,12 @@ Public Class FormMainTests
         Assert.Equal("RUNNING", frm.StatusBarPanelSvcStatus.Text)
         Assert.False(frm.MenuItemServiceStart.Enabled)
         Assert.True(frm.CMenuItemStop.Enabled)
+        frm.MenuItemServicePause.PerformClick()
+        Assert.Equal("PAUSED", frm.StatusBarPanelSvcStatus.Text)
+        Assert.True(frm.MenuItemServiceContinue.Enabled)
+        Assert.False(frm.MenuItemServicePause.Enabled)
+        frm.MenuItemServiceContinue.PerformClick()
+        Assert.Equal("RUNNING", frm.StatusBarPanelSvcStatus.Text)
         frm.MenuItemServiceStop.PerformClick()
         Assert.Equal("STOPPED", frm.StatusBarPanelSvcStatus.Text)
         Assert.Equal("STOPPED", g_gdbsmgrServiceStatus)
