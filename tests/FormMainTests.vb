@@ -47,4 +47,28 @@ Public Class FormMainTests
         frm.Close()
     End Sub
 
+    <Fact>
+    Public Sub HelpAboutShowsNameVersionCopyrightAndOkClosesIt()
+        g_ProductDesc = "Test product"
+        g_PublishVersion = "9.8.7"
+        g_CopyrightDesc = "Copyright test line"
+        Dim dataRoot As String = Nothing
+        Dim frm As FormMain = ShowFormMain(MakeAppPath(dataRoot))
+        Dim texts As String() = Nothing
+        Using timer As New Timer With {.Interval = 200}
+            AddHandler timer.Tick, Sub()
+                                       Dim about As CFrmAbout = Application.OpenForms.OfType(Of CFrmAbout)().FirstOrDefault()
+                                       If about Is Nothing Then Return
+                                       timer.Stop()
+                                       texts = {about.LblName.Text, about.LblVersion.Text, about.LblCopyright.Text}
+                                       about.BtnConfirm.PerformClick()
+                                   End Sub
+            timer.Start()
+            frm.MenuItemAbout.PerformClick()
+        End Using
+        Assert.Equal({"Test product", "9.8.7", "Copyright test line"}, texts)
+        Assert.Empty(Application.OpenForms.OfType(Of CFrmAbout)())
+        frm.Close()
+    End Sub
+
 End Class
