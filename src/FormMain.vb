@@ -57,6 +57,7 @@ Public Class FormMain
     End Sub
 
     Protected Overrides Sub OnResize(ByVal e As System.EventArgs)
+        MyBase.OnResize(e)
     End Sub
 
 

@@ -12,6 +12,11 @@ Public Class FormMainTests
     Public Sub ConfigureOpenFillsBothTreesAndCloseKeepsTheEdit()
         Dim dataRoot As String = Nothing
         Dim frm As FormMain = ShowFormMain(MakeAppPath(dataRoot))
+        Dim resized As Boolean = False
+        AddHandler frm.Resize, Sub() resized = True
+        frm.Width += 100
+        Assert.True(resized)
+        Assert.Equal(frm.ClientSize.Width, frm.TabControl1.Width)
         frm.MenuItemOpen.PerformClick()
         Assert.Equal(1, frm.GdbsCfgXtree1.TreeView1.Nodes.Count)
         Assert.Equal(dataRoot, frm.DomCfgXtree1.TreeView1.Nodes(0).Text)
