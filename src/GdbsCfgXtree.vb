@@ -15,7 +15,7 @@ Partial Public Class GdbsCfgXtree : Inherits GdbsMgrXTree
 
     Friend ObjGdbsCfg As GdbsCfg
 
-#Region "custom evnent definition"
+#Region "custom event definition"
     ''' <summary>
     ''' Friend, so only code in this assembly can handle it.
     ''' </summary>

@@ -27,7 +27,7 @@ Public Class PropertyGridXTree
         PropertyGrid1.SelectedObject = HshCfgObjs(CurrentTNode)
     End Sub
 
-    ' for the reuse object bindings will be overrided by child class to update cfgProp25 binding
+    ' overridden by the child classes to note what an edit in the grid changed
     Protected Overridable Sub PropValueChanged(ByVal O As Object, ByVal a As PropertyValueChangedEventArgs)
     End Sub
 End Class
