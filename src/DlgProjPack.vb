@@ -12,19 +12,16 @@ Public Class DlgProjPack
 
         ' Ajoutez une initialisation quelconque après l'appel InitializeComponent().
         m_srcProjName = strProjName
-        ' If ProjCfg or its mDomain is Nothing, the constructor throws here, before any field is
-        ' set.
-        Dim domCfg As DomCfg = ProjCfg.mDomain
-        m_domain = domCfg.Name
+        ' If ProjCfg or its mDomain is Nothing, the constructor throws here.
+        m_domain = ProjCfg.mDomain.Name
         m_proj = ProjCfg.Name
         Dim ProjCatCfgs() As DomProjCatCfg = ProjCfg.mCatalog
         ' A project with no catalogs leaves m_catalogs as Nothing rather than an empty array, so
         ' readers must check for Nothing.
-        If (Not ProjCatCfgs Is Nothing) AndAlso ProjCatCfgs.Length > 0 Then
+        If ProjCatCfgs IsNot Nothing AndAlso ProjCatCfgs.Length > 0 Then
             ReDim m_catalogs(ProjCatCfgs.Length - 1)
-            Dim idx As Integer
-            For idx = 0 To ProjCatCfgs.Length - 1 Step 1
-                m_catalogs(idx) = (ProjCatCfgs(idx)).Name
+            For idx As Integer = 0 To ProjCatCfgs.Length - 1
+                m_catalogs(idx) = ProjCatCfgs(idx).Name
             Next
         End If
         ' Load is wired by hand here instead of through a Handles clause.

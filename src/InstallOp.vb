@@ -29,10 +29,6 @@ Public Class InstallOp
         DataRootPath = DomXtree.DataRootPath
         ' Only the presence of this file decides UseGlobCgiDir; its contents are not read. The
         ' check runs once, at construction.
-        If System.IO.File.Exists(DataRootPath & "\cgi-bin\" & "UseGlobCgiDir.cfg") Then
-            UseGlobCgiDir = True
-        Else
-            UseGlobCgiDir = False
-        End If
+        UseGlobCgiDir = System.IO.File.Exists(DataRootPath & "\cgi-bin\UseGlobCgiDir.cfg")
     End Sub
 End Class
