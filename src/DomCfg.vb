@@ -51,7 +51,7 @@ Public Class DomCfg
             Return CType(mFrozen, FrozenType)
         End Get
         Set(ByVal Value As FrozenType)
-            mFrozen = CInt(Value)
+            mFrozen = Value
         End Set
     End Property
 

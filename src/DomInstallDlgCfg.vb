@@ -29,26 +29,26 @@ Imports System.ComponentModel
     ''' </summary>
     <System.ComponentModel.ReadOnly(True)> <XmlIgnore()> Public Property DomainName() As String
         Get
-            Return (mDomainName)
+            Return mDomainName
         End Get
         Set(ByVal Value As String)
             mDomainName = Value
         End Set
     End Property ' string 
     ''' <summary>
-    ''' Casts between the stored Int32 and XsBool on every access.
+    ''' Converts between the stored Int32 and XsBool on every access.
     ''' </summary>
     <System.ComponentModel.Browsable(False)> <System.ComponentModel.ReadOnly(True)> <System.ComponentModel.DefaultValue(XsBool.Yes)> <XmlIgnore()> Public Property UsingCatStructXml() As XsBool
         Get
-            Return (CType(mUsingCatStructXml, XsBool))
+            Return CType(mUsingCatStructXml, XsBool)
         End Get
         Set(ByVal Value As XsBool)
-            mUsingCatStructXml = CType(Value, Int32)
+            mUsingCatStructXml = Value
         End Set
     End Property ' bool
     <System.ComponentModel.Browsable(False)> <System.ComponentModel.ReadOnly(True)> <XmlIgnore()> Public Property SrcDomainName() As String
         Get
-            Return (mSrcDomainName)
+            Return mSrcDomainName
         End Get
         Set(ByVal Value As String)
             mSrcDomainName = Value
@@ -56,7 +56,7 @@ Imports System.ComponentModel
     End Property ' string 
     <System.ComponentModel.Browsable(False)> <System.ComponentModel.ReadOnly(True)> <XmlIgnore()> Public Property DomainPath() As String
         Get
-            Return (mDomainPath)
+            Return mDomainPath
         End Get
         Set(ByVal Value As String)
             mDomainPath = Value
@@ -64,7 +64,7 @@ Imports System.ComponentModel
     End Property ' string 
     <System.ComponentModel.Browsable(False)> <System.ComponentModel.ReadOnly(True)> <XmlIgnore()> Public Property SrcDomainPath() As String
         Get
-            Return (mSrcDomainPath)
+            Return mSrcDomainPath
         End Get
         Set(ByVal Value As String)
             mSrcDomainPath = Value
@@ -72,7 +72,7 @@ Imports System.ComponentModel
     End Property ' string 
     <System.ComponentModel.Browsable(False)> <System.ComponentModel.ReadOnly(True)> <XmlIgnore()> Public Property InstallResult() As Integer
         Get
-            Return (mInstallResult)
+            Return mInstallResult
         End Get
         Set(ByVal Value As Integer)
             mInstallResult = Value
